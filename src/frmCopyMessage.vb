@@ -1,0 +1,3 @@
+Public Class frmCopyMessage
+
+End Class
