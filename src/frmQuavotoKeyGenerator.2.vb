@@ -10,6 +10,7 @@ Partial Public Class frmQuavotoKeyGenerator
     End Sub
 
     Private Function DisplayLicenseForm(ByVal objLicense As LicenseValidator)
+        Return frmLicenceKey.ShowDialog()
     End Function
 
     '--------------------------------------------------------------------

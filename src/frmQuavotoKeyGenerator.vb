@@ -147,11 +147,7 @@ Partial Public Class frmQuavotoKeyGenerator
     ''' </summary>
     Private _smPinner As smPinner
 
-    ''' <summary>
-    ''' This stays Nothing until an instance is assigned, and any member call before then throws a
-    ''' NullReferenceException.
-    ''' </summary>
-    Private objLicense As LicenseValidator
+    Private objLicense As New LicenseValidator
     ''' <summary>
     ''' A Short holds at most 32,767. With Visual Basic's default integer overflow checks, adding 1
     ''' past that throws an OverflowException rather than wrapping to -32,768.
