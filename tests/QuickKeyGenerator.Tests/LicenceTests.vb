@@ -25,7 +25,8 @@ Public Class LicenceTests
                 Thread.Sleep(200)
             Next
             Assert.NotEqual("", dialog)
-            Process.Start("xdotool", "windowactivate --sync " & dialog.Split(ChrW(10))(0) & " key Escape").WaitForExit()
+            Dim cancel As String = WindowIds("^Cancel$").Split(ChrW(10))(0)
+            Process.Start("xdotool", "mousemove --window " & cancel & " 10 10 click 1").WaitForExit()
             Assert.True(app.WaitForExit(20000))
             Assert.Equal(0, app.ExitCode)
         End Using
