@@ -77,7 +77,7 @@ Public Class frmEncrypt
             myAllFolders = Directory.GetFiles(appDataPath & "\MyEDS\")
 
             For Each myAllFolder As String In myAllFolders
-                Dim vArrfldr() As String = myAllFolder.Split("\"c)
+                Dim vArrfldr() As String = myAllFolder.Split("\"c, "/"c)
                 Dim vLen As Integer = vArrfldr.Length
                 Dim vFldr As String = vArrfldr(vLen - 1)
                 ' Matches ".enc" anywhere in the name, so "a.enc.bak" is listed as well.

@@ -203,8 +203,6 @@ Partial Public Class frmQuavotoKeyGenerator
         End If
 
 
-        lstKeys.Items.Clear()
-        lstDetached.Items.Clear()
         pnlDrag.Visible = False
         varCopy = False
         pnlStatus.BringToFront()
@@ -483,9 +481,9 @@ Partial Public Class frmQuavotoKeyGenerator
 
         On Error Resume Next
 
-        ' Accepts an optional leading plus and digits only, e.g. "+12" or "40". An empty box also
-        ' matches.
-        Dim oRegularExpression As Match = Regex.Match(txtNumberOfKeys.Text, "^[+]?\d*$")
+        ' Accepts an optional leading plus, digits and thousands separators, e.g. "+12" or
+        ' "100,000". An empty box also matches.
+        Dim oRegularExpression As Match = Regex.Match(txtNumberOfKeys.Text, "^[+]?[\d,]*$")
         If Not oRegularExpression.Success Then
             MessageBox.Show(MSG_Youhaveenteredanalphabeticcharacter & vbCrLf & MSG_Pleaseenternumericsonly,
                                 MSG, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -561,7 +559,7 @@ Partial Public Class frmQuavotoKeyGenerator
 
             pnlCopy.Location = New Point(628, 272)
             pnlCopy.Visible = False
-            varSaveKeys = True
+            varSaveKeys = False
         Catch ex As Exception
             pnlCopy.Location = New Point(628, 272)
             pnlCopy.Visible = False

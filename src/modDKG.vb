@@ -724,23 +724,16 @@ Public Module modDKG
                 Randomize()
                 Randomize()
                 Randomize()
-                ' Adding keyLen shifts the index up by the character position, so it ranges from
-                ' keyLen to Len(allChars) - 1 + keyLen. Example: with 600 characters and keyLen =
-                ' 5 the value can reach 604. Indices 600 to 604 are past the end and are handled
-                ' by the Try below.
-                Val = CInt(fnSecureRnd() * fnSecureRnd() * fnSecureRnd() * (Len(allChars) - 1) + keyLen)
+                Val = CInt(fnSecureRnd() * fnSecureRnd() * fnSecureRnd() * (Len(allChars) - 1))
                 ' Redraws once when the index equals the previous character's index. The second
                 ' draw is kept even if it matches again, so repeated neighbours become rarer but
-                ' are not ruled out. oldVal starts at 0 and Val is at least keyLen here, so the
-                ' first character is never redrawn.
+                ' are not ruled out.
                 If oldVal = Val Then
                     Randomize()
-                    Val = CInt(fnSecureRnd() * fnSecureRnd() * fnSecureRnd() * (Len(allChars) - 1) + keyLen)
+                    Val = CInt(fnSecureRnd() * fnSecureRnd() * fnSecureRnd() * (Len(allChars) - 1))
                 End If
                 oldVal = Val
 
-                ' Chars throws for an index past the end. The catch appends "a" instead, so the
-                ' key still gets exactly keyLength characters.
                 Try
                     sb.Append(allChars.Trim.Chars(Val))
                 Catch ex As Exception
@@ -812,10 +805,10 @@ Public Module modDKG
                 Randomize()
                 Randomize()
                 Randomize()
-                Val = CInt(fnSecureRnd() * fnSecureRnd() * fnSecureRnd() * (Len(allChars) - 1) + keyLen)
+                Val = CInt(fnSecureRnd() * fnSecureRnd() * fnSecureRnd() * (Len(allChars) - 1))
                 If oldVal = Val Then
                     Randomize()
-                    Val = CInt(fnSecureRnd() * fnSecureRnd() * fnSecureRnd() * (Len(allChars) - 1) + keyLen)
+                    Val = CInt(fnSecureRnd() * fnSecureRnd() * fnSecureRnd() * (Len(allChars) - 1))
                 End If
                 oldVal = Val
                 Try
@@ -1348,12 +1341,11 @@ Public Module modDKG
         lst.BeginUpdate()
         Dim j As Integer
 
-        ' VB evaluates the For bound once, so the loop runs once per originally selected item.
-        ' Each pass removes the lowest selected index, which is the next selected item still in
-        ' the list.
-        For j = 0 To lst.SelectedIndices.Count() - 1
+        ' Removed from the highest selected index down: Mono does not shift the selected indices
+        ' above a removed item.
+        For j = lst.SelectedIndices.Count() - 1 To 0 Step -1
             If lst.SelectedIndex <> ListBox.NoMatches Then
-                lst.Items.RemoveAt(lst.SelectedIndex)
+                lst.Items.RemoveAt(lst.SelectedIndices(j))
             End If
         Next
         lst.EndUpdate()
@@ -1484,9 +1476,9 @@ Public Module modDKG
         lst.BeginUpdate()
         Dim j As Integer
 
-        For j = 0 To lst.SelectedIndices.Count() - 1
+        For j = lst.SelectedIndices.Count() - 1 To 0 Step -1
             If lst.SelectedIndex <> ListBox.NoMatches Then
-                lst.Items.RemoveAt(lst.SelectedIndex)
+                lst.Items.RemoveAt(lst.SelectedIndices(j))
             End If
         Next
         lst.EndUpdate()
@@ -1590,9 +1582,9 @@ Public Module modDKG
         lst.BeginUpdate()
         Dim j As Integer
 
-        For j = 0 To lst.SelectedIndices.Count() - 1
+        For j = lst.SelectedIndices.Count() - 1 To 0 Step -1
             If lst.SelectedIndex <> ListBox.NoMatches Then
-                lst.Items.RemoveAt(lst.SelectedIndex)
+                lst.Items.RemoveAt(lst.SelectedIndices(j))
             End If
         Next
         lst.EndUpdate()
@@ -1704,9 +1696,9 @@ Public Module modDKG
         lst.BeginUpdate()
         Dim j As Integer
 
-        For j = 0 To lst.SelectedIndices.Count() - 1
+        For j = lst.SelectedIndices.Count() - 1 To 0 Step -1
             If lst.SelectedIndex <> ListBox.NoMatches Then
-                lst.Items.RemoveAt(lst.SelectedIndex)
+                lst.Items.RemoveAt(lst.SelectedIndices(j))
             End If
         Next
         lst.EndUpdate()
@@ -1787,35 +1779,35 @@ Public Module modDKG
             End If
             Dim afile As New IO.FileInfo(defaultDirectory & "\AppFiles\file.txt")
             If Not afile.Exists Then
-                afile.Create()
+                afile.Create().Close()
             End If
             afile = New IO.FileInfo(defaultDirectory & "\AppFiles\fileCB.txt")
             If Not afile.Exists Then
-                afile.Create()
+                afile.Create().Close()
             End If
             afile = New IO.FileInfo(defaultDirectory & "\AppFiles\fileCB1.txt")
             If Not afile.Exists Then
-                afile.Create()
+                afile.Create().Close()
             End If
             afile = New IO.FileInfo(defaultDirectory & "\AppFiles\fileCBDetached.txt")
             If Not afile.Exists Then
-                afile.Create()
+                afile.Create().Close()
             End If
             afile = New IO.FileInfo(defaultDirectory & "\AppFiles\fileClipboard.txt")
             If Not afile.Exists Then
-                afile.Create()
+                afile.Create().Close()
             End If
             afile = New IO.FileInfo(defaultDirectory & "\AppFiles\fileClipboardDetached.txt")
             If Not afile.Exists Then
-                afile.Create()
+                afile.Create().Close()
             End If
             afile = New IO.FileInfo(defaultDirectory & "\AppFiles\Undo.txt")
             If Not afile.Exists Then
-                afile.Create()
+                afile.Create().Close()
             End If
             afile = New IO.FileInfo(defaultDirectory & "\AppFiles\UndoDetached.txt")
             If Not afile.Exists Then
-                afile.Create()
+                afile.Create().Close()
             End If
         Catch ex As IO.IOException
             MessageBox.Show(MSG_OperationCancelled, MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)

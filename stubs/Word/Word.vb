@@ -85,6 +85,8 @@ Namespace Microsoft.Office.Interop.Word
             Using font As New Font("Courier New", 10), doc As New PrintDocument()
                 AddHandler doc.PrintPage,
                     Sub(sender As Object, e As PrintPageEventArgs)
+                        ' Mono draws a printer's page in points, not in hundredths of an inch.
+                        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
                         Dim y As Single = e.MarginBounds.Top
                         While nextLine < lines.Length AndAlso y + font.GetHeight(e.Graphics) <= e.MarginBounds.Bottom
                             e.Graphics.DrawString(lines(nextLine), font, Brushes.Black, e.MarginBounds.Left, y)
