@@ -88,6 +88,22 @@ Public Module Behind
         Return seen
     End Function
 
+    ''' <summary>Answers Mono's file dialog (a modal DialogForm): sFile typed in its name box and its
+    ''' OK button pressed, or Cancel for an empty name. Other forms are left alone.</summary>
+    Public Sub FileDialog(ByVal f As Form, ByVal sFile As String)
+        If f.GetType().Name <> "DialogForm" Then Exit Sub
+        If String.IsNullOrEmpty(sFile) Then
+            f.DialogResult = DialogResult.Cancel
+        Else
+            f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = sFile
+            CType(f.AcceptButton, Button).PerformClick()
+        End If
+    End Sub
+
+    Public Function Keys(ByVal lst As ListBox) As String()
+        Return lst.Items.Cast(Of Object).Select(Function(o) o.ToString()).ToArray()
+    End Function
+
     ''' <summary>Lets the window paint and the generator thread finish.</summary>
     Public Sub WaitForGenerate()
         While th IsNot Nothing AndAlso th.IsAlive

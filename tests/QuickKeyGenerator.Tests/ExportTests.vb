@@ -2,13 +2,6 @@ Imports System.IO
 
 Public Class ExportTests
 
-    ' Mono's SaveFileDialog is a modal DialogForm: a file name typed in its box and its Save button.
-    Private Shared Sub SaveAs(ByVal f As Form, ByVal sFile As String)
-        If f.GetType().Name <> "DialogForm" Then Exit Sub
-        f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = sFile
-        If sFile = "" Then f.DialogResult = DialogResult.Cancel Else CType(f.AcceptButton, Button).PerformClick()
-    End Sub
-
     ' Opens the menu item's form, sets it up with choose, presses Export and answers the file dialog.
     Private Shared Function Export(ByVal item As ToolStripMenuItem, ByVal choose As Action(Of Form), ByVal sFile As String) As List(Of String)
         Dim busy As Boolean = False
@@ -17,7 +10,7 @@ Public Class ExportTests
                                                              busy = True
                                                              choose(f)
                                                              Dim btnExport As Button = f.Controls.Find("btnExport", False).OfType(Of Button).First()
-                                                             Answering(Sub(g) SaveAs(g, sFile), Sub() btnExport.PerformClick())
+                                                             Answering(Sub(g) FileDialog(g, sFile), Sub() btnExport.PerformClick())
                                                              f.Controls.Find("btnClose", False).OfType(Of Button).First().PerformClick()
                                                          End Sub, Sub() item.PerformClick()))
     End Function

@@ -23,14 +23,8 @@ Public Class FileTests
                    If f.GetType().Name = "MessageBoxForm" Then
                        seen.Add(f.Text)
                        f.DialogResult = reply
-                   ElseIf f.GetType().Name = "DialogForm" Then
-                       If path Is Nothing Then
-                           CType(f.CancelButton, Button).PerformClick()
-                       Else
-                           f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                           CType(f.AcceptButton, Button).PerformClick()
-                       End If
                    End If
+                   FileDialog(f, path)
                End Sub
     End Function
 
@@ -45,10 +39,6 @@ Public Class FileTests
 
     Private Shared Function NewFile(ByVal ext As String) As String
         Return Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ext)
-    End Function
-
-    Private Shared Function Keys(ByVal lst As ListBox) As String()
-        Return lst.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToArray()
     End Function
 
     Private Shared Function Generated() As frmQuavotoKeyGenerator

@@ -10,10 +10,6 @@ Public Class GenerateTests
         MainForm().cmbKeyLength.SelectedIndex = 5
     End Sub
 
-    Private Shared Function Keys(ByVal lst As ListBox) As List(Of String)
-        Return lst.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToList()
-    End Function
-
     Private Shared Sub Generate(ByVal frm As frmQuavotoKeyGenerator, ByVal count As String)
         frm.txtNumberOfKeys.Text = count
         Messages(DialogResult.No, Sub()
@@ -43,7 +39,7 @@ Public Class GenerateTests
 
         Generate(frm, "2,000")
 
-        Dim k As List(Of String) = Keys(frm.lstKeys)
+        Dim k As String() = Keys(frm.lstKeys)
         Assert.Equal(2000, k.Distinct(StringComparer.Ordinal).Count())
         Assert.All(k, Sub(x) Assert.Matches("^([A-Za-z0-9]{3}/){3}[A-Za-z0-9]{3}$", x))
         Assert.Equal(k, Keys(frm.lstDetached))
