@@ -106,7 +106,12 @@ Public Module Behind
 
     ''' <summary>Lets the window paint and the generator thread finish.</summary>
     Public Sub WaitForGenerate()
-        While th IsNot Nothing AndAlso th.IsAlive
+        WaitFor(th)
+    End Sub
+
+    ''' <summary>Lets the window paint while t runs.</summary>
+    Public Sub WaitFor(ByVal t As Thread)
+        While t IsNot Nothing AndAlso t.IsAlive
             Application.DoEvents()
             Thread.Sleep(20)
         End While

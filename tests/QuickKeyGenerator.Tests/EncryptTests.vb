@@ -17,14 +17,6 @@ Public Class EncryptTests
         Return Application.OpenForms.OfType(Of frmEncrypt)().Last(Function(f) f.Visible)
     End Function
 
-    Private Shared Sub Await(ByVal t As Thread)
-        While t IsNot Nothing AndAlso t.IsAlive
-            Application.DoEvents()
-            Thread.Sleep(20)
-        End While
-        Application.DoEvents()
-    End Sub
-
     Private Shared Function Import(ByVal frm As frmQuavotoKeyGenerator, ByVal key As String) As List(Of String)
         Return Messages(DialogResult.OK,
             Sub()
@@ -34,7 +26,7 @@ Public Class EncryptTests
                 dlg.cmbFile.SelectedItem = "keys.enc"
                 dlg.txtKey.Text = key
                 dlg.btnExport.PerformClick()
-                Await(thDecrypt)
+                WaitFor(thDecrypt)
             End Sub)
     End Function
 
@@ -48,7 +40,7 @@ Public Class EncryptTests
                 dlg.txtFileName.Text = "keys"
                 dlg.txtKey.Text = "abcdefghij"
                 dlg.btnExport.PerformClick()
-                Await(thEncrypt)
+                WaitFor(thEncrypt)
             End Sub)
 
         Assert.Equal({"Exported successfully"}, seen.ToArray())
