@@ -19,9 +19,8 @@ Public Class frmEncrypt
                 Exit Sub
             End If
 
-            ' Length is checked before trimming, but the worker uses the trimmed key, so "  abcd
-            ' " passes at 8 characters and stores "abcd".
-            If txtKey.Text.Length < 6 Or txtKey.Text.Length > 24 Then
+            ' The trimmed key is checked, the one the worker uses.
+            If txtKey.Text.Trim.Length < 6 Or txtKey.Text.Trim.Length > 24 Then
                 ' The caption holds the 6–24 rule in the current language.
                 MsgBox(lblSFile.Text)
                 Exit Sub
@@ -45,7 +44,7 @@ Public Class frmEncrypt
                 Exit Sub
             End If
 
-            If txtKey.Text.Length < 6 Or txtKey.Text.Length > 24 Then
+            If txtKey.Text.Trim.Length < 6 Or txtKey.Text.Trim.Length > 24 Then
                 MsgBox(lblDecryption.Text.Trim)
                 Exit Sub
             End If
@@ -65,8 +64,6 @@ Public Class frmEncrypt
     End Sub
 
     Private Sub frmEncrypt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        ' sbExport and sbImport read and write this form's controls from their worker thread; this
-        ' setting stops WinForms from raising cross-thread errors for that.
         CheckForIllegalCrossThreadCalls = False
 
         Try
@@ -114,6 +111,8 @@ Public Class frmEncrypt
         End Try
     End Sub
     Private Sub sbExport()
+        ' The controls are read and changed on the thread they belong to; the worker waits.
+        If InvokeRequired Then Invoke(New MethodInvoker(AddressOf sbExport)) : Exit Sub
         GC.Collect()
         GC.WaitForPendingFinalizers()
 
@@ -147,6 +146,7 @@ Public Class frmEncrypt
         thEncrypt.Abort()
     End Sub
     Public Sub sbImport()
+        If InvokeRequired Then Invoke(New MethodInvoker(AddressOf sbImport)) : Exit Sub
         ' List entries already carry ".enc", so none is appended.
         Dim varPath As String = appDataPath & "\MyEDS\" & cmbFile.Text.Trim
         tempPnl.BringToFront()

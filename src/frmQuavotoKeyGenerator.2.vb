@@ -182,13 +182,6 @@ Partial Public Class frmQuavotoKeyGenerator
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Dim _name As String
-        If th.IsAlive = True Then
-
-            If th.ThreadState = ThreadState.Suspended Then
-                th.Resume()
-            End If
-            th.Abort()
-        End If
 
         If varSaveKeys = True And lstKeys.Items.Count > 0 And ExportToolStripMenuItem.Enabled = True Then
             dlgResult = CShort(MsgBox(MSG_Wouldyouliketosavegeneratedkeys & "?", vbYesNoCancel, MSG))
@@ -226,6 +219,14 @@ Partial Public Class frmQuavotoKeyGenerator
         Else
             varSaveSettings = defaultDirectory & "\Settings\lastSettings.qkgs"
             sbSaveSelectedOption()
+        End If
+        ' Only now that the program ends is the worker stopped: Cancel leaves it running.
+        If th.IsAlive = True Then
+
+            If th.ThreadState = ThreadState.Suspended Then
+                th.Resume()
+            End If
+            th.Abort()
         End If
         End
     End Sub

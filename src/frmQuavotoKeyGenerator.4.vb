@@ -282,6 +282,8 @@ Partial Public Class frmQuavotoKeyGenerator
 
 
             s.Close()
+            lstKeys.EndUpdate()
+            lstDetached.EndUpdate()
 
             ' Cleared a second time because the worker can still add keys between the first clear
             ' and the abort.
@@ -574,8 +576,7 @@ Partial Public Class frmQuavotoKeyGenerator
         ' Always the same file under defaultDirectory. It is overwritten each time, and a missing
         ' Settings folder ends in the cancelled message.
         varSaveSettings = defaultDirectory + "\Settings\DefaultSettings.qkgs"
-        sbSaveSelectedOption()
-        MsgBox(MSG_Settingsaresaved, MsgBoxStyle.Information, MSG)
+        If sbSaveSelectedOption() Then MsgBox(MSG_Settingsaresaved, MsgBoxStyle.Information, MSG)
 
     End Sub
 
@@ -616,7 +617,7 @@ Partial Public Class frmQuavotoKeyGenerator
         OpenToolStripMenuItem.Enabled = False
     End Sub
 
-    Private Sub sbSaveSelectedOption()
+    Private Function sbSaveSelectedOption() As Boolean
         Try
             Dim s As New FileStream(varSaveSettings, FileMode.Create, FileAccess.Write)
             Dim sw As New StreamWriter(s)
@@ -667,8 +668,10 @@ Partial Public Class frmQuavotoKeyGenerator
             sw.Close()
         Catch ex As Exception
             MsgBox(MSG_OperationCancelled, MsgBoxStyle.Critical, MSG)
+            Return False
         End Try
-    End Sub
+        Return True
+    End Function
     Private Sub sbShowSelectedOption()
         Dim strCtrlName As String = ""
         Dim strRootFile As String = varSaveSettings

@@ -31,20 +31,13 @@ Partial Public Class frmQuavotoKeyGenerator
             varFirstTime = True
             btnClose_Click(sender, e)
         Else
-            ' Abort is not delivered to a thread while it is suspended, so a suspended worker
-            ' is resumed first and then aborted before the process ends.
-            If th.IsAlive Then
-                If th.ThreadState = System.Threading.ThreadState.Suspended Then th.Resume()
-                th.Abort()
-            End If
-
             ' The save prompt appears only when keys exist and export is enabled. In every
             ' other case, only the settings are saved.
             If varSaveKeys = True And lstKeys.Items.Count > 0 And ExportToolStripMenuItem.Enabled = True Then
                 dlgResult = Convert.ToInt16(MsgBox(MSG_Wouldyouliketosavegeneratedkeys & "?", MsgBoxStyle.YesNoCancel, MSG))
 
                 ' The MsgBox results are 7 for No and 2 for Cancel. Anything else is Yes.
-                ' Cancel keeps the form open and saves nothing.
+                ' Cancel keeps the form open, saves nothing and leaves the worker running.
                 If dlgResult = 7 Then 'No
                     varSaveSettings = defaultDirectory & "\Settings\lastSettings.qkgs"
                     sbSaveSelectedOption()
@@ -66,6 +59,7 @@ Partial Public Class frmQuavotoKeyGenerator
                     ' False, so the form closes without writing keys or settings and without
                     ' reaching End.
                     If dlgfiletosave.Length = 0 Then
+                        If th.IsAlive Then th.Abort()
                         Exit Sub
                     End If
                     ' The loop pumps messages so the "saving" panel is painted before the
@@ -100,6 +94,12 @@ Partial Public Class frmQuavotoKeyGenerator
                 sbSaveSelectedOption()
             End If
 
+            ' Abort is not delivered to a thread while it is suspended, so a suspended worker
+            ' is resumed first and then aborted before the process ends.
+            If th.IsAlive Then
+                If th.ThreadState = System.Threading.ThreadState.Suspended Then th.Resume()
+                th.Abort()
+            End If
             End
         End If
     End Sub
@@ -182,8 +182,8 @@ Partial Public Class frmQuavotoKeyGenerator
 #Region "Print"
 
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click 'Print.Click
+        Dim app As Microsoft.Office.Interop.Word.Application
         Try
-            Dim app As Microsoft.Office.Interop.Word.Application
             Dim doc As Microsoft.Office.Interop.Word.Document
             Dim rng As Microsoft.Office.Interop.Word.Range
             Dim obj1 As Object
@@ -301,9 +301,10 @@ Partial Public Class frmQuavotoKeyGenerator
             ' printer.
             doc.ActiveWindow.PrintOut(vWhat1, vCopies, vPages, vRange, vOutputFileName, vFrom, vTo, vItem, vNumCopies, vPageType, vPrintToFile, vCollate, vFileName, vActivePrinterMacGX, vManualDuplexPrint)
 
-            ' Close(True) saves changes. The two GC calls then let the runtime release the COM
-            ' wrappers that still reference Word objects.
+            ' Close(True) saves changes and Quit ends this Word. The two GC calls then let the
+            ' runtime release the COM wrappers that still reference Word objects.
             doc.Close(True)
+            app.Quit()
             GC.Collect()
             GC.WaitForPendingFinalizers()
 
@@ -311,6 +312,7 @@ Partial Public Class frmQuavotoKeyGenerator
             pnlCopy.Visible = False
 
         Catch err As COMException
+            If app IsNot Nothing Then app.Quit()
             GC.Collect()
             GC.WaitForPendingFinalizers()
             pnlCopy.Location = New Point(628, 272)

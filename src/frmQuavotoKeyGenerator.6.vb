@@ -49,7 +49,8 @@ Partial Public Class frmQuavotoKeyGenerator
                 Exit Sub
             End If
 
-            ' Ends every running Word process before a new Word instance is started.
+            ' Ends the Word processes left running without a window before a new Word instance
+            ' is started.
             Call KillAllWords()
 
             WordApp = New Word.Application
@@ -76,8 +77,9 @@ Partial Public Class frmQuavotoKeyGenerator
             ' PrintOut uses Word's active printer. The default-printer check above only confirms
             ' that a default printer exists.
             PrintDoc.ActiveWindow.PrintOut()
-            ' Passing True saves any changes on close.
+            ' Passing True saves any changes on close. Quit ends this Word.
             PrintDoc.Close(True)
+            WordApp.Quit()
             ' Collect and WaitForPendingFinalizers let the runtime release the COM wrappers held
             ' for the Word objects.
             GC.Collect()
@@ -85,6 +87,7 @@ Partial Public Class frmQuavotoKeyGenerator
             pnlCopy.Location = New Point(628, 272)
             pnlCopy.Visible = False
         Catch ex As System.Runtime.InteropServices.COMException
+            If WordApp IsNot Nothing Then WordApp.Quit()
             GC.Collect()
             GC.WaitForPendingFinalizers()
             pnlCopy.Location = New Point(628, 272)
@@ -95,7 +98,8 @@ Partial Public Class frmQuavotoKeyGenerator
 
     ''' <summary>
     ''' Goes through every process and ends those whose main module is WINWORD.EXE, in any letter
-    ''' case. Processes whose MainModule cannot be read throw, and the empty Catch skips them.
+    ''' case, and that show no window, so a Word the user works in is left alone. Processes whose
+    ''' MainModule cannot be read throw, and the empty Catch skips them.
     ''' </summary>
     Private Sub KillAllWords()
 
@@ -104,7 +108,7 @@ Partial Public Class frmQuavotoKeyGenerator
         processlist = System.Diagnostics.Process.GetProcesses()
         For Each p In processlist
             Try
-                If p.MainModule.ModuleName.ToUpper = "WINWORD.EXE" Then p.Kill()
+                If p.MainModule.ModuleName.ToUpper = "WINWORD.EXE" And p.MainWindowHandle = IntPtr.Zero Then p.Kill()
             Catch ex As Exception
 
             End Try

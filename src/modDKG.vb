@@ -19,8 +19,8 @@ Public Module modDKG
     Private upperHalfKeyCounter As Integer = 0
     Private KeyCounter As Integer
     Private keyLengthForUpperHalf As Byte
-    Private lstU As ListBox
-    Private lstDU As ListBox
+    Private lstU As New ListBox()
+    Private lstDU As New ListBox()
     ''' <summary>
     ''' Holds the keys of the current unique batch for duplicate checks. sbGetUniqueCode_UND and
     ''' sbGetUniqueCode_UD clear it at the start, and GenrateUpperHalfKey reads it too.
@@ -636,11 +636,10 @@ Public Module modDKG
                 Randomize()
                 Randomize()
                 Randomize()
-                ' Three factors below 1 keep the product below 1, so i stays in 0 to Len(allChars)
-                ' - 1. Example: with 600 characters the largest product is about 598.9999, which
-                ' rounds to 599, the last valid index. Assigning to an Integer rounds to nearest
-                ' (banker's rounding) rather than truncating.
-                i = CSng(fnSecureRnd() * fnSecureRnd() * fnSecureRnd() * (Len(allChars) - 1))
+                ' One draw below 1 times the pool length, rounded down, gives every index from 0
+                ' to Len(allChars) - 1 the same chance. The Double keeps the product below the
+                ' length.
+                i = CInt(Int(fnSecureRnd() * CDbl(Len(allChars))))
                 sb.Append(allChars.Trim.Chars(i))
             Next
             lst.Items.Add(sb.ToString)
@@ -682,7 +681,7 @@ Public Module modDKG
                 Randomize()
                 Randomize()
                 Randomize()
-                i = CSng(fnSecureRnd() * fnSecureRnd() * fnSecureRnd() * (Len(allChars) - 1))
+                i = CInt(Int(fnSecureRnd() * CDbl(Len(allChars))))
                 sb.Append(allChars.Trim.Chars(i))
             Next
             key = PatternedInsert(sb.ToString, varDelimiter).ToString()
@@ -724,13 +723,13 @@ Public Module modDKG
                 Randomize()
                 Randomize()
                 Randomize()
-                Val = CInt(fnSecureRnd() * fnSecureRnd() * fnSecureRnd() * (Len(allChars) - 1))
+                Val = CInt(Int(fnSecureRnd() * CDbl(Len(allChars))))
                 ' Redraws once when the index equals the previous character's index. The second
                 ' draw is kept even if it matches again, so repeated neighbours become rarer but
                 ' are not ruled out.
                 If oldVal = Val Then
                     Randomize()
-                    Val = CInt(fnSecureRnd() * fnSecureRnd() * fnSecureRnd() * (Len(allChars) - 1))
+                    Val = CInt(Int(fnSecureRnd() * CDbl(Len(allChars))))
                 End If
                 oldVal = Val
 
@@ -805,10 +804,10 @@ Public Module modDKG
                 Randomize()
                 Randomize()
                 Randomize()
-                Val = CInt(fnSecureRnd() * fnSecureRnd() * fnSecureRnd() * (Len(allChars) - 1))
+                Val = CInt(Int(fnSecureRnd() * CDbl(Len(allChars))))
                 If oldVal = Val Then
                     Randomize()
-                    Val = CInt(fnSecureRnd() * fnSecureRnd() * fnSecureRnd() * (Len(allChars) - 1))
+                    Val = CInt(Int(fnSecureRnd() * CDbl(Len(allChars))))
                 End If
                 oldVal = Val
                 Try
@@ -866,13 +865,13 @@ Public Module modDKG
                 Randomize()
                 Randomize()
                 Randomize()
-                Val = CInt(fnSecureRnd() * fnSecureRnd() * fnSecureRnd() * (Len(allChars) - 1))
+                Val = CInt(Int(fnSecureRnd() * CDbl(Len(allChars))))
 
                 ' Without the position offset Val can be 0, so the first character is redrawn
                 ' whenever it lands on index 0, because oldVal starts at 0.
                 If oldVal = Val Then
                     Randomize()
-                    Val = CInt(fnSecureRnd() * fnSecureRnd() * fnSecureRnd() * (Len(allChars) - 1))
+                    Val = CInt(Int(fnSecureRnd() * CDbl(Len(allChars))))
                 End If
                 oldVal = Val
 
@@ -881,7 +880,7 @@ Public Module modDKG
             key = PatternedInsert(sb.ToString, varDelimiter).ToString
 
             If table.Rows.Contains(key.ToString) Then
-                KeyCounter += 1
+                Mainkeyconter += 1
             Else
                 table.Rows.Add(key.ToString)
                 lstU.Items.Add(key)
@@ -889,7 +888,7 @@ Public Module modDKG
             End If
 
             sb.Remove(0, sb.Length)
-            KeyCounter -= 1
+            Mainkeyconter -= 1
         End While
 
     End Sub
@@ -903,11 +902,11 @@ Public Module modDKG
     Private Function PatternedInsert(ByVal sourceValue As String, ByVal insertedChar As Char) As System.Text.StringBuilder
 
         ' you could always use a regular expression... but that would require another using section and another compilation section.
-        'Handles invalid argument exceptions... you know the params will be well defined.
-        On Error Resume Next
         If varDelimiterSpace <= 0 Then
             Throw New ArgumentException("Insert index must be a positive, non-zero number")
         End If
+        'Handles invalid argument exceptions... you know the params will be well defined.
+        On Error Resume Next
 
         Dim sBuilder As New System.Text.StringBuilder()
 
@@ -1214,12 +1213,13 @@ Public Module modDKG
     ''' key, shows MSG_Invalidkey.
     ''' </summary>
     Public Sub sbDecryptedFileDataToListview(sFile As String, bIncludeHidden As Boolean, Skey As String)
+        Dim FileStreamObj As FileStream = Nothing
 
         Try
             Dim counter As Integer
             'Create a FileStream with mode FileMode.Open 
             Dim eD As New EncryptDecrypt()
-            Dim FileStreamObj As New FileStream(sFile, FileMode.Open, FileAccess.Read)
+            FileStreamObj = New FileStream(sFile, FileMode.Open, FileAccess.Read)
             'Create first StreamReader object instance  
             Dim Reader As StreamReader = New StreamReader(FileStreamObj)
             'Create second StreamReader object instance 
@@ -1245,6 +1245,10 @@ Public Module modDKG
                     decrypted = Reader2.ReadLine()
 
                     If decrypted.Contains(checkHeaderText) = False Then
+                        tempLst.EndUpdate()
+                        tempLstDth.EndUpdate()
+                        Reader2.Close()
+                        s.Close()
                         MsgBox(MSG_OperationCancelled)
                         Exit Sub
                     End If
@@ -1281,9 +1285,10 @@ Public Module modDKG
                 Clipboard.Clear()
             End If
         Catch ex As Exception
-            frmQuavotoKeyGenerator.lstKeys.EndUpdate()
-            frmQuavotoKeyGenerator.lstDetached.EndUpdate()
-            s.Close()
+            tempLst.EndUpdate()
+            tempLstDth.EndUpdate()
+            If FileStreamObj IsNot Nothing Then FileStreamObj.Close()
+            If s IsNot Nothing Then s.Close()
             MsgBox(MSG_Invalidkey)
         End Try
 

@@ -137,7 +137,7 @@ Public Class smPinner
                 Or objtemp.Name = "Pin to Start Men&u" Then
                     ' A pin verb being offered is taken to mean the file is not pinned yet.
                     _isPinned = False
-                    RaiseEvent onPinned()
+                    RaiseEvent onUnPinned()
                     Exit Sub
                 End If
             Next
@@ -145,7 +145,8 @@ Public Class smPinner
             RaiseEvent onError("Pin Check Error")
             Exit Sub
         End Try
-        RaiseEvent onUnPinned()
+        _isPinned = True
+        RaiseEvent onPinned()
     End Sub
 
 
@@ -168,7 +169,7 @@ Public Class smPinner
                     'Pin the file
                     objtemp.DoIt()
                     _isPinned = True
-                    RaiseEvent onUnPinned()
+                    RaiseEvent onPinned()
                     ' Only the first matching verb runs. If none matches, no event is raised and
                     ' the state is unchanged.
                     Exit For
@@ -194,13 +195,13 @@ Public Class smPinner
             For Each objtemp In _winShellFile.Verbs()
 
                 'this next bit seems to be language dependant and may need to be changed in future
-                If objtemp.Name = "P&in to Start menus" _
+                If objtemp.Name = "Unp&in from Start menu" _
                 Or objtemp.Name = "Unpin from Start Men&u" Then
 
                     'UnPin the file
                     objtemp.DoIt()
                     _isPinned = False
-                    RaiseEvent onPinned()
+                    RaiseEvent onUnPinned()
                     Exit For
                 End If
             Next

@@ -7,6 +7,10 @@ Namespace Microsoft.Office.Interop.Word
 
     Public Class Application
         Public ReadOnly Property Documents As New Documents()
+
+        ' No Word process runs behind the stand-in, so there is nothing to end.
+        Public Sub Quit(Optional ByRef SaveChanges As Object = Nothing, Optional ByRef OriginalFormat As Object = Nothing, Optional ByRef RouteDocument As Object = Nothing)
+        End Sub
     End Class
 
     Public Class ApplicationClass

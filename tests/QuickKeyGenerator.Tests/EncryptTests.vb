@@ -33,6 +33,7 @@ Public Class EncryptTests
     <Fact>
     Public Sub ExportWritesTheKeyHeaderAndOneBase64LineAKey()
         Dim frm As frmQuavotoKeyGenerator = Fill()
+        frm.btnClear.Enabled = False
         Dim seen As List(Of String) = Messages(DialogResult.OK,
             Sub()
                 frm.EncryptedFileToolStripMenuItem.PerformClick()
@@ -44,6 +45,7 @@ Public Class EncryptTests
             End Sub)
 
         Assert.Equal({"Exported successfully"}, seen.ToArray())
+        Assert.True(frm.btnClear.Enabled)
         Dim lines() As String = File.ReadAllLines(appDataPath & "\MyEDS\keys.enc")
         Assert.Equal("""Key"",", lines(0))
         Dim ed As New EncryptDecrypt()
@@ -77,8 +79,10 @@ Public Class EncryptTests
         sbEncryptedListviewToCSV(appDataPath & "\MyEDS\keys.enc", False, "abcdefghij")
         frm.lstKeys.Items.Clear()
         frm.chkCopyClipBoard.Checked = True
+        frm.btnClear.Enabled = False
 
         Assert.Empty(Import(frm, "abcdefghij"))
+        Assert.True(frm.btnClear.Enabled)
         Assert.Equal(Keys, frm.lstKeys.Items.Cast(Of String)().ToArray())
         Assert.Equal(Keys, frm.lstDetached.Items.Cast(Of String)().ToArray())
         Assert.Equal(Keys, Clipboard.GetText().Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries))
@@ -96,6 +100,13 @@ Public Class EncryptTests
 
         Assert.Equal({"Invalid key"}, Import(frm, "wrongkey12").ToArray())
         Assert.Empty(frm.lstKeys.Items)
+        ' The file is let go after a failed import, also when its first line is not the header.
+        Using New FileStream(appDataPath & "\MyEDS\keys.enc", FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+        End Using
+        File.WriteAllText(appDataPath & "\MyEDS\keys.enc", "AB12CD" & vbCrLf)
+        Assert.Equal({"Operation cancelled"}, Import(frm, "abcdefghij").ToArray())
+        Using New FileStream(appDataPath & "\MyEDS\keys.enc", FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+        End Using
     End Sub
 
 End Class

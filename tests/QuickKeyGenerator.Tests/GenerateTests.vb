@@ -79,6 +79,34 @@ Public Class GenerateTests
     End Sub
 
     <Fact>
+    Public Sub EveryPlaceOfThePoolIsDrawnAsOftenAsAnother()
+        MainForm()
+        allChars = "0123456789"
+        Dim lst As New ListBox
+        sbGetUniqueCode_DND(New Label, lst, New ListBox, 1, 5000, New CheckBox)
+        Assert.InRange(Keys(lst).Count(Function(k) k < "5"), 2250, 2750)
+    End Sub
+
+    <Fact>
+    Public Sub ADelimitedGeneratorRefusesASpacingOfZeroInsteadOfHanging()
+        MainForm()
+        varDelimiter = "-"
+        varDelimiterSpace = 0
+        Dim refused As Boolean = False
+        Dim run As New Thread(Sub()
+                                  Try
+                                      sbGetUniqueCode_DD(New Label, New ListBox, New ListBox, 4, 1, New CheckBox)
+                                  Catch ex As ArgumentException
+                                      refused = True
+                                  End Try
+                              End Sub)
+        run.Start()
+        If Not run.Join(10000) Then run.Abort()
+        s.Close()
+        Assert.True(refused)
+    End Sub
+
+    <Fact>
     Public Sub TheKeyFileIsFreeRightAfterTheAppFoldersAreMade()
         MainForm()
         File.Delete(appDataPath & "\AppFiles\file.txt")
@@ -187,9 +215,14 @@ Public Class GenerateTests
         frm.rdoNumeric.Checked = True
         frm.cmbKeyLength.SelectedIndex = 3
         Generate(frm, "10")
+        ' A worker still running (as one waiting on its own save prompt) goes on after Cancel.
+        th = New Thread(Sub() Thread.Sleep(Timeout.Infinite))
+        th.Start()
         Dim ask As String() = {"Would you like to save the generated keys?"}
         Assert.Equal(ask, Messages(DialogResult.Cancel, Sub() frm.btnExit.PerformClick()))
         Assert.Equal(ask, Messages(DialogResult.Cancel, Sub() frm.Close()))
+        Assert.False(th.Join(500))
+        th.Abort()
         Assert.True(frm.Visible)
         Assert.Equal(10, frm.lstKeys.Items.Count)
     End Sub

@@ -10,9 +10,18 @@ Public Class HelpTests
         File.WriteAllText(folder & "\Quick Key Generator.exe", "")
 
         Dim first As New smPinner(folder, "\Quick Key Generator.exe")
+        Dim other As New smPinner(folder, "\Quick Key Generator.exe")
         Assert.False(first.IsPinned)
+        Dim events As New List(Of String)
+        AddHandler first.onPinned, Sub() events.Add("pinned")
+        AddHandler first.onUnPinned, Sub() events.Add("unpinned")
+        first.checkPinned()
         first.Pin()
+        ' Pinned by another object since other last looked.
+        other.checkPinned()
 
+        Assert.Equal({"unpinned", "pinned"}, events.ToArray())
+        Assert.True(other.IsPinned)
         Assert.True(New smPinner(folder, "\Quick Key Generator.exe").IsPinned)
     End Sub
 
