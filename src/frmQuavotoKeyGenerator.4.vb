@@ -218,10 +218,11 @@ Partial Public Class frmQuavotoKeyGenerator
 
         btnGenerate.Enabled = False
 
-        th.Start()
-
+        ' Ended before the worker starts, so its BeginUpdate holds while it adds keys.
         lstDetached.EndUpdate()
         lstKeys.EndUpdate()
+
+        th.Start()
     End Sub
     Private Sub btnClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClear.Click
         If lstKeys.Items.Count <= 0 Then
