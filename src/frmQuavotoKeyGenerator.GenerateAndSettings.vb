@@ -9,7 +9,7 @@ Partial Public Class frmQuavotoKeyGenerator
 
     Public Sub sbRunGenerate()
 
-        Dim strMsgbox As String
+        Dim answer As MsgBoxResult
         Dim sfd As SaveFileDialog
         Dim strFileName As String
         Dim doEve As Integer
@@ -21,12 +21,11 @@ Partial Public Class frmQuavotoKeyGenerator
         If Iscount < 1 Then
             If (varSaveKeys = True And ExportToolStripMenuItem.Enabled = True) Or (varSaveKeys = True And grbCharacterType.Enabled = False) Then
                 Iscount = 1
-                strMsgbox = String.Empty
-                strMsgbox = MsgBox(MSG_Wouldyouliketosavegeneratedkeys & "?", MsgBoxStyle.YesNoCancel, MSG)
+                answer = MsgBox(MSG_Wouldyouliketosavegeneratedkeys & "?", MsgBoxStyle.YesNoCancel, MSG)
                 ' No skips saving and goes on to generate. Cancel returns without generating.
-                If strMsgbox = vbNo Then
+                If answer = vbNo Then
                     Iscount = 0
-                ElseIf strMsgbox = vbCancel Then
+                ElseIf answer = vbCancel Then
                     Iscount = 0
                     btnGenerate.Enabled = True
 

@@ -184,7 +184,7 @@ Partial Public Class frmQuavotoKeyGenerator
         Dim _name As String
 
         If varSaveKeys = True And lstKeys.Items.Count > 0 And ExportToolStripMenuItem.Enabled = True Then
-            dlgResult = CShort(MsgBox(MSG_Wouldyouliketosavegeneratedkeys & "?", vbYesNoCancel, MSG))
+            dlgResult = MsgBox(MSG_Wouldyouliketosavegeneratedkeys & "?", vbYesNoCancel, MSG)
 
             If dlgResult = MsgBoxResult.No Then
                 varSaveSettings = defaultDirectory & "\Settings\lastSettings.qkgs"

@@ -34,14 +34,14 @@ Partial Public Class frmQuavotoKeyGenerator
             ' The save prompt appears only when keys exist and export is enabled. In every
             ' other case, only the settings are saved.
             If varSaveKeys = True And lstKeys.Items.Count > 0 And ExportToolStripMenuItem.Enabled = True Then
-                dlgResult = Convert.ToInt16(MsgBox(MSG_Wouldyouliketosavegeneratedkeys & "?", MsgBoxStyle.YesNoCancel, MSG))
+                dlgResult = MsgBox(MSG_Wouldyouliketosavegeneratedkeys & "?", MsgBoxStyle.YesNoCancel, MSG)
 
-                ' The MsgBox results are 7 for No and 2 for Cancel. Anything else is Yes.
+                ' Anything other than No or Cancel is Yes.
                 ' Cancel keeps the form open, saves nothing and leaves the worker running.
-                If dlgResult = 7 Then 'No
+                If dlgResult = MsgBoxResult.No Then
                     varSaveSettings = defaultDirectory & "\Settings\lastSettings.qkgs"
                     sbSaveSelectedOption()
-                ElseIf dlgResult = 2 Then
+                ElseIf dlgResult = MsgBoxResult.Cancel Then
                     e.Cancel = True
                     Exit Sub
                 Else 'Okey, save keys to text file
