@@ -14,7 +14,6 @@ Partial Public Class frmQuavotoKeyGenerator
         Dim strFileName As String
         Dim doEve As Integer
         Dim doEve1 As Integer
-        Dim pntJob As Point
 
         ' Iscount is 1 only while the save prompt is open, and every answer sets it back to 0. The
         ' prompt appears only when the last run's keys are marked unsaved.
@@ -35,14 +34,13 @@ Partial Public Class frmQuavotoKeyGenerator
                     Iscount = 0
                     btnGenerate.Enabled = True
                     sfd = New SaveFileDialog
-                    strFileName = String.Empty
                     sfd.Filter = "Text files (*.txt)|*.txt"
                     sfd.Title = "Save File As..."
                     sfd.InitialDirectory = defaultDirectory
                     sfd.ShowDialog()
 
 
-                    strFileName = sfd.FileName.ToString
+                    strFileName = sfd.FileName
 
 
                     ' A cancelled dialog leaves FileName empty, and nothing is saved or generated.
@@ -209,7 +207,6 @@ Partial Public Class frmQuavotoKeyGenerator
 
         th = New Threading.Thread(AddressOf sbRunGenerate)
 
-        th.Priority = ThreadPriority.Highest
         th.Priority = ThreadPriority.Highest
         ' Clipboard calls made at the end of sbRunGenerate only work from a single-threaded
         ' apartment thread, so the worker must be STA before it starts.
@@ -530,14 +527,13 @@ Partial Public Class frmQuavotoKeyGenerator
             Dim doEve As Integer
             Dim doEve1 As Integer
             sfd = New SaveFileDialog
-            strFileName = String.Empty
 
             sfd.Filter = "Text files (*.txt)|*.txt"
             sfd.Title = "Save As..."
             sfd.InitialDirectory = defaultDirectory
             sfd.ShowDialog()
 
-            strFileName = sfd.FileName.ToString
+            strFileName = sfd.FileName
 
             ' The key list is marked as saved only after the file is written. Any error hides the
             ' panel and reports the operation as cancelled.
@@ -783,7 +779,7 @@ Partial Public Class frmQuavotoKeyGenerator
                         If objControlft.Length > 0 Then
                             If TypeOf (objControlft(0)) Is TextBox Then
                                 objTxtBox = CType(objControlft(0), TextBox)
-                                objTxtBox.Text = strArr(2).ToString
+                                objTxtBox.Text = strArr(2)
                             End If
 
                         End If

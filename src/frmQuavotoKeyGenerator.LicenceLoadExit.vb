@@ -193,14 +193,13 @@ Partial Public Class frmQuavotoKeyGenerator
                 Exit Sub
             Else
                 Dim dlgSaveKeyFile As New SaveFileDialog
-                _name = String.Empty
                 dlgSaveKeyFile.Filter = "Text files (*.txt)|*.txt"
                 dlgSaveKeyFile.Title = "Save As..."
 
                 dlgSaveKeyFile.InitialDirectory = defaultDirectory
                 dlgSaveKeyFile.ShowDialog()
 
-                _name = dlgSaveKeyFile.FileName.ToString
+                _name = dlgSaveKeyFile.FileName
 
                 If _name.Length = 0 Then
                     Exit Sub

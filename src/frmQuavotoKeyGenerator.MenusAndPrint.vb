@@ -47,14 +47,13 @@ Partial Public Class frmQuavotoKeyGenerator
                 Else 'Okey, save keys to text file
                     e.Cancel = False
                     dlg = New SaveFileDialog
-                    dlgfiletosave = String.Empty
 
                     dlg.Filter = "Text files (*.txt)|*.txt"
                     dlg.Title = "Save As..."
                     dlg.InitialDirectory = defaultDirectory
                     dlg.ShowDialog()
 
-                    dlgfiletosave = dlg.FileName.ToString()
+                    dlgfiletosave = dlg.FileName
                     ' An empty name means the save dialog was dismissed. e.Cancel is already
                     ' False, so the form closes without writing keys or settings and without
                     ' reaching End.
@@ -354,7 +353,6 @@ Partial Public Class frmQuavotoKeyGenerator
             Dim tmpline As String
 
             openFileExport = New OpenFileDialog
-            fileToOpen = String.Empty
             openFileExport.Title = "Open..."
             openFileExport.Filter = "Text Files (*.txt)|*.txt"
             openFileExport.InitialDirectory = defaultDirectory
@@ -367,7 +365,6 @@ Partial Public Class frmQuavotoKeyGenerator
             Else
                 fs = New FileStream(fileToOpen, FileMode.Open, FileAccess.Read)
                 sr = New StreamReader(fs)
-                tmpline = String.Empty
 
                 ' Both lists and strClipboard are emptied before reading, so loading a file
                 ' replaces the previous keys rather than appending to them.

@@ -624,7 +624,7 @@ Public Module modDKG
         fs = New FileStream(appDataPath & "\AppFiles\file.txt", FileMode.Create, FileAccess.Write)
         s = New StreamWriter(fs)
         lblKeyNo.Text = ""
-        lblKeyNo.Text = MSG_Generating & " " & sNum.ToString & " " & MSG_keys
+        lblKeyNo.Text = MSG_Generating & " " & sNum & " " & MSG_keys
 
         ' Counts down from totalKeys - 1 to 0, producing exactly totalKeys keys. A totalKeys of 0
         ' or less produces none. KeyCounter is a module field shared with checkUnique and the
@@ -673,7 +673,7 @@ Public Module modDKG
         fs = New FileStream(appDataPath & "\AppFiles\file.txt", FileMode.Create, FileAccess.Write)
         s = New StreamWriter(fs)
         lblKeyNo.Text = ""
-        lblKeyNo.Text = MSG_Generating & " " & sNum.ToString & " " & MSG_keys
+        lblKeyNo.Text = MSG_Generating & " " & sNum & " " & MSG_keys
 
         For KeyCounter = totalKeys - 1 To 0 Step -1
             i = 0
@@ -711,7 +711,7 @@ Public Module modDKG
         fs = New FileStream(appDataPath & "\AppFiles\file.txt", FileMode.Create, FileAccess.Write)
         s = New StreamWriter(fs)
         lblKeyNo.Text = ""
-        lblKeyNo.Text = MSG_Generating & " " & sNum.ToString & " " & MSG_uniquekeys
+        lblKeyNo.Text = MSG_Generating & " " & sNum & " " & MSG_uniquekeys
         KeyCounter = totalKeys - 1
         table.Rows.Clear()
         Dim sw As New Stopwatch
@@ -788,7 +788,7 @@ Public Module modDKG
         fs = New FileStream(appDataPath & "\AppFiles\file.txt", FileMode.Create, FileAccess.Write)
         s = New StreamWriter(fs)
         lblKeyNo.Text = ""
-        lblKeyNo.Text = MSG_Generating & " " & sNum.ToString & " " & MSG_uniquekeys
+        lblKeyNo.Text = MSG_Generating & " " & sNum & " " & MSG_uniquekeys
         Dim Val As Integer
         Dim oldVal As Integer
         KeyCounter = totalKeys - 1
