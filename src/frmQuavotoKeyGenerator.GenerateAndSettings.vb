@@ -15,23 +15,23 @@ Partial Public Class frmQuavotoKeyGenerator
         Dim doEve As Integer
         Dim doEve1 As Integer
 
-        ' Iscount is 1 only while the save prompt is open, and every answer sets it back to 0. The
-        ' prompt appears only when the last run's keys are marked unsaved.
-        If Iscount < 1 Then
+        ' savePromptCount is 1 only while the save prompt is open, and every answer sets it back
+        ' to 0. The prompt appears only when the last run's keys are marked unsaved.
+        If savePromptCount < 1 Then
             If (varSaveKeys = True And ExportToolStripMenuItem.Enabled = True) Or (varSaveKeys = True And grbCharacterType.Enabled = False) Then
-                Iscount = 1
+                savePromptCount = 1
                 answer = MsgBox(MSG_Wouldyouliketosavegeneratedkeys & "?", MsgBoxStyle.YesNoCancel, MSG)
                 ' No skips saving and goes on to generate. Cancel returns without generating.
                 If answer = vbNo Then
-                    Iscount = 0
+                    savePromptCount = 0
                 ElseIf answer = vbCancel Then
-                    Iscount = 0
+                    savePromptCount = 0
                     btnGenerate.Enabled = True
 
                     Exit Sub
                 Else
 
-                    Iscount = 0
+                    savePromptCount = 0
                     btnGenerate.Enabled = True
                     sfd = New SaveFileDialog
                     sfd.Filter = "Text files (*.txt)|*.txt"

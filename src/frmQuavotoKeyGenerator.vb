@@ -152,5 +152,5 @@ Partial Public Class frmQuavotoKeyGenerator
     ''' A Short holds at most 32,767. With Visual Basic's default integer overflow checks, adding 1
     ''' past that throws an OverflowException rather than wrapping to -32,768.
     ''' </summary>
-    Private Iscount As Short
+    Private savePromptCount As Short
 End Class

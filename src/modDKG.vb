@@ -15,7 +15,7 @@ Public Module modDKG
     ''' </summary>
     Public keysCnt As Integer
     Public keysCntDetached As Integer
-    Private Mainkeyconter As Integer = 0
+    Private mainKeyCounter As Integer = 0
     Private upperHalfKeyCounter As Integer = 0
     Private KeyCounter As Integer
     Private keyLengthForUpperHalf As Byte
@@ -23,7 +23,7 @@ Public Module modDKG
     Private lstDU As New ListBox()
     ''' <summary>
     ''' Holds the keys of the current unique batch for duplicate checks. sbGetUniqueCode_UND and
-    ''' sbGetUniqueCode_UD clear it at the start, and GenrateUpperHalfKey reads it too.
+    ''' sbGetUniqueCode_UD clear it at the start, and GenerateUpperHalfKey reads it too.
     ''' </summary>
     Public table As New DataTable
     'Program Path variables
@@ -851,14 +851,14 @@ Public Module modDKG
     ''' Draws keys of keyLengthForUpperHalf characters into lstU and lstDU. Each key is checked
     ''' against table, so it does not repeat a key of the current unique batch.
     ''' </summary>
-    Public Sub GenrateUpperHalfKey()
+    Public Sub GenerateUpperHalfKey()
         Dim key As String
         Dim keyLen As Byte
         Dim rndGen As Random = New Random()
         Dim sb As System.Text.StringBuilder = New System.Text.StringBuilder()
         key = String.Empty
 
-        While Mainkeyconter >= upperHalfKeyCounter
+        While mainKeyCounter >= upperHalfKeyCounter
             Dim Val As Integer = 0
             Dim oldVal As Integer = 0
             For keyLen = 1 To keyLengthForUpperHalf
@@ -880,7 +880,7 @@ Public Module modDKG
             key = PatternedInsert(sb.ToString, varDelimiter).ToString
 
             If table.Rows.Contains(key.ToString) Then
-                Mainkeyconter += 1
+                mainKeyCounter += 1
             Else
                 table.Rows.Add(key.ToString)
                 lstU.Items.Add(key)
@@ -888,7 +888,7 @@ Public Module modDKG
             End If
 
             sb.Remove(0, sb.Length)
-            Mainkeyconter -= 1
+            mainKeyCounter -= 1
         End While
 
     End Sub
