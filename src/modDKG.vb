@@ -1173,8 +1173,8 @@ Public Module modDKG
             Dim sName As String
             Dim encrypted As Byte()
             Dim s1 As String
-            Dim q As String = "" & Chr(34) & ""
-            Dim r As String = "" & Chr(34) & ","
+            Dim q As String = Chr(34)
+            Dim r As String = Chr(34) & ","
             Dim w As String
 
             w = q & "Key" & r

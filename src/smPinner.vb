@@ -70,7 +70,7 @@ Public Class smPinner
                 End If
 
                 'Create the namespace for the Pin directory
-                _winShellNS = _winShell.Namespace(_PinDirectory.ToString())
+                _winShellNS = _winShell.Namespace(_PinDirectory)
                 If _winShellNS Is Nothing Then
                     RaiseEvent onError("Pin Directory Error")
                     Return False
@@ -105,7 +105,7 @@ Public Class smPinner
                 End If
 
                 'Create a namespace item of the file to be pinned
-                _winShellFile = _winShellNS.ParseName(_PinFile.ToString())
+                _winShellFile = _winShellNS.ParseName(_PinFile)
                 If _winShellFile Is Nothing Then
                     RaiseEvent onError("Pin File Error")
                     Return False
