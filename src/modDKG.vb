@@ -623,7 +623,6 @@ Public Module modDKG
         ' batch can be read back as one string. The AppFiles folder must already exist.
         fs = New FileStream(appDataPath & "\AppFiles\file.txt", FileMode.Create, FileAccess.Write)
         s = New StreamWriter(fs)
-        lblKeyNo.Text = ""
         lblKeyNo.Text = MSG_Generating & " " & sNum & " " & MSG_keys
 
         ' Counts down from totalKeys - 1 to 0, producing exactly totalKeys keys. A totalKeys of 0
@@ -633,8 +632,6 @@ Public Module modDKG
             i = 0
             For keyLen = 1 To keyLength
 
-                Randomize()
-                Randomize()
                 Randomize()
                 ' One draw below 1 times the pool length, rounded down, gives every index from 0
                 ' to Len(allChars) - 1 the same chance. The Double keeps the product below the
@@ -672,14 +669,11 @@ Public Module modDKG
         key = String.Empty
         fs = New FileStream(appDataPath & "\AppFiles\file.txt", FileMode.Create, FileAccess.Write)
         s = New StreamWriter(fs)
-        lblKeyNo.Text = ""
         lblKeyNo.Text = MSG_Generating & " " & sNum & " " & MSG_keys
 
         For KeyCounter = totalKeys - 1 To 0 Step -1
             i = 0
             For keyLen = 1 To keyLength
-                Randomize()
-                Randomize()
                 Randomize()
                 i = CInt(Int(fnSecureRnd() * CDbl(Len(allChars))))
                 sb.Append(allChars.Trim.Chars(i))
@@ -710,7 +704,6 @@ Public Module modDKG
         key = String.Empty
         fs = New FileStream(appDataPath & "\AppFiles\file.txt", FileMode.Create, FileAccess.Write)
         s = New StreamWriter(fs)
-        lblKeyNo.Text = ""
         lblKeyNo.Text = MSG_Generating & " " & sNum & " " & MSG_uniquekeys
         KeyCounter = totalKeys - 1
         table.Rows.Clear()
@@ -720,8 +713,6 @@ Public Module modDKG
             Dim Val As Integer = 0
             Dim oldVal As Integer = 0
             For keyLen = 1 To keyLength
-                Randomize()
-                Randomize()
                 Randomize()
                 Val = CInt(Int(fnSecureRnd() * CDbl(Len(allChars))))
                 ' Redraws once when the index equals the previous character's index. The second
@@ -787,7 +778,6 @@ Public Module modDKG
 
         fs = New FileStream(appDataPath & "\AppFiles\file.txt", FileMode.Create, FileAccess.Write)
         s = New StreamWriter(fs)
-        lblKeyNo.Text = ""
         lblKeyNo.Text = MSG_Generating & " " & sNum & " " & MSG_uniquekeys
         Dim Val As Integer
         Dim oldVal As Integer
@@ -801,8 +791,6 @@ Public Module modDKG
             oldVal = 0
             j = 0
             For keyLen = 1 To keyLength
-                Randomize()
-                Randomize()
                 Randomize()
                 Val = CInt(Int(fnSecureRnd() * CDbl(Len(allChars))))
                 If oldVal = Val Then
@@ -862,8 +850,6 @@ Public Module modDKG
             Dim Val As Integer = 0
             Dim oldVal As Integer = 0
             For keyLen = 1 To keyLengthForUpperHalf
-                Randomize()
-                Randomize()
                 Randomize()
                 Val = CInt(Int(fnSecureRnd() * CDbl(Len(allChars))))
 
