@@ -231,7 +231,7 @@ Partial Public Class frmQuavotoKeyGenerator
 
             ' An empty default printer name is treated the same as having no printer
             ' installed.
-            strDefPrinter = DefaultPrinterName.ToString()
+            strDefPrinter = DefaultPrinterName()
             If strDefPrinter = "" Then
                 MsgBox(MSG_Printernotfound, MsgBoxStyle.Critical, MSG)
                 Exit Sub

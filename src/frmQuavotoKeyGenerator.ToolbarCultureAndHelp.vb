@@ -43,7 +43,7 @@ Partial Public Class frmQuavotoKeyGenerator
                 MsgBox(MSG_Printernotfound, MsgBoxStyle.Critical, MSG)
                 Exit Sub
             End If
-            strDefPrinter = DefaultPrinterName.ToString
+            strDefPrinter = DefaultPrinterName()
             If strDefPrinter = "" Then
                 MsgBox(MSG_Printernotfound, MsgBoxStyle.Critical, MSG)
                 Exit Sub
